@@ -1,0 +1,72 @@
+Partial Class HardwareTester
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+    Friend WithEvents updnPulseDurationX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents updnPulseAmplitudeX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnExecutePwmPulseX As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtEncX As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents pnlYaxis As System.Windows.Forms.Panel
+    Friend WithEvents chkYAxisHomeSwitch As System.Windows.Forms.CheckBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtIndexAngleY As System.Windows.Forms.TextBox
+    Friend WithEvents updnPulseDurationY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents updnPulseAmplitudeY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnExecutePwmPulseY As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtEncY As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents TabGeneralIO As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage10 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage11 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage12 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage13 As System.Windows.Forms.TabPage
+    Friend WithEvents btnDivideByZero As System.Windows.Forms.Button
+    Friend WithEvents chkWatchDogDisabled As System.Windows.Forms.CheckBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents updnIOTimerInterval As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnClearMaxTime As System.Windows.Forms.Button
+    Friend WithEvents txtTimeBtwnCycles As System.Windows.Forms.TextBox
+    Friend WithEvents txtMaxTimeBtwnIO As System.Windows.Forms.TextBox
+    Friend WithEvents chkEnableDisplayUpdate As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEnableIO As System.Windows.Forms.CheckBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtFpgaInitStatus As System.Windows.Forms.TextBox
+    Friend WithEvents txtTimerHWIORunning As System.Windows.Forms.TextBox
+    Friend WithEvents chkServoFaultX As System.Windows.Forms.CheckBox
+    Friend WithEvents chkServoFaultY As System.Windows.Forms.CheckBox
+    Friend WithEvents chkServoFaultZ As System.Windows.Forms.CheckBox
+    Friend WithEvents chkXAxisServoReset As System.Windows.Forms.CheckBox
+    Friend WithEvents chkYAxisServoReset As System.Windows.Forms.CheckBox
+    Friend WithEvents chkZAxisServoReset As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTP23 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtInputPortData2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents cmbOutputRawDataAddress As System.Windows.Forms.ComboBox
+    Friend WithEvents txtOutputRawDataValue As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents btnWriteRawOutputData As System.Windows.Forms.Button
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox23 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox35 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox34 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox33 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents chkATCBackCommand2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkATCFrontCommand2 As System.Windows.Forms.CheckBox
+#End Region
+End Class

@@ -1,0 +1,53 @@
+Partial Class HardwareTester
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkOutputSpare1 As System.Windows.Forms.CheckBox
+    Friend WithEvents sliderXAxisBias As System.Windows.Forms.TrackBar
+    Friend WithEvents txtXAxisBias As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents txtYAxisBias As System.Windows.Forms.TextBox
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents sliderYAxisBias As System.Windows.Forms.TrackBar
+    Friend WithEvents chkEnableYAxis As System.Windows.Forms.CheckBox
+    Friend WithEvents txtZAxisBias As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents sliderZAxisBias As System.Windows.Forms.TrackBar
+    Friend WithEvents chkEnableZAxis As System.Windows.Forms.CheckBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents txtXAxisRpm As System.Windows.Forms.TextBox
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtSpindleRPM As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtYAxisRpm As System.Windows.Forms.TextBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents txtZAxisRpm As System.Windows.Forms.TextBox
+    Friend WithEvents chkNcReady4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents btnGoToHomeX As System.Windows.Forms.Button
+    Friend WithEvents btnStopX As System.Windows.Forms.Button
+    Friend WithEvents btnGoToHomeY As System.Windows.Forms.Button
+    Friend WithEvents btnGoToHomeZ As System.Windows.Forms.Button
+    Friend WithEvents btnStopY As System.Windows.Forms.Button
+    Friend WithEvents btnStopZ As System.Windows.Forms.Button
+    Friend WithEvents btnAxisTestX As System.Windows.Forms.Button
+    Friend WithEvents btnAxisTestY As System.Windows.Forms.Button
+    Friend WithEvents btnAxisTestZ As System.Windows.Forms.Button
+    Friend WithEvents btnBackDoor As System.Windows.Forms.Button
+    Friend WithEvents chkAnalogTestSpindle As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAnalogTestZ As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAnalogTestY As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAnalogTestX As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdAnalogTestMinus10V As System.Windows.Forms.Button
+    Friend WithEvents cmdAnalogTestMinus5V As System.Windows.Forms.Button
+    Friend WithEvents cmdAnalogTestPlus0V As System.Windows.Forms.Button
+    Friend WithEvents cmdAnalogTestPlus5V As System.Windows.Forms.Button
+    Friend WithEvents cmdAnalogTestPlus10V As System.Windows.Forms.Button
+    Friend WithEvents txtAnalogTestCmdDecimal As System.Windows.Forms.TextBox
+    Friend WithEvents cmdAnalogTestBinaryDown As System.Windows.Forms.Button
+    Friend WithEvents cmdAnalogTestBinaryUp As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtCommandedVoltage As System.Windows.Forms.TextBox
+End Class
