@@ -193,7 +193,6 @@ Partial Public Class HardwareTester
 
     End Sub
 
-    Private Const DAC_MAX_VOLTS As Double = 10.0#
     Private Sub ConvertVoltsToBinary(ByVal Volts As Double)
 
 

@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Builds every part, then runs all tests under Mono on a virtual X display (Xvfb).
+# Exits non-zero when the build or a test fails.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build MillingMachineTools.slnx -nologo -v quiet
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+export MONO_IOMAP=all
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
+    001_HardwareTester/tests/bin/Debug/net48/HardwareTester.Tests.dll \
+    -parallel none -noshadow "$@"
