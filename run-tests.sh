@@ -3,9 +3,10 @@
 # Exits non-zero when the build or a test fails.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build MillingMachineTools.slnx -nologo -v quiet
+dotnet build MillingMachineTools.slnx -nologo -v quiet -clp:ErrorsOnly
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
     001_HardwareTester/tests/bin/Debug/net48/HardwareTester.Tests.dll \
+    002_LogViewer/tests/bin/Debug/net48/LogViewer.Tests.dll \
     -parallel none -noshadow "$@"

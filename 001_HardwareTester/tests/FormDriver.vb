@@ -69,7 +69,7 @@ Public Module FormDriver
         If field IsNot Nothing Then Return CStr(field.GetValue(box))
         Dim text As String = box.Text
         For Each ctl As Control In box.Controls
-            If TypeOf ctl Is Label OrElse ctl.HasChildren Then text &= vbLf & ShownText(ctl)
+            If TypeOf ctl Is Label OrElse TypeOf ctl Is TextBox OrElse ctl.HasChildren Then text &= vbLf & ShownText(ctl)
         Next
         Return text
     End Function

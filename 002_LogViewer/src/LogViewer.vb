@@ -144,6 +144,8 @@ Public Class LogViewer
                 ' Check if user canceled opening of file
                 If i_OpenMode <> Dialog.enumOpenMode.Cancel Then
 
+                    ' The open cell edit ends first: its row must still exist when the edit commits.
+                    dgLogData.EndEdit()
                     dt.Clear()
                     dtTestData.Clear()
                     ' This matches no row unless its criticality is literally NONE, so rows added
@@ -439,6 +441,7 @@ Public Class LogViewer
                 strNewRowFilter = strColCriticality & " = 'NONE'"
             End If
 
+            dgLogData.EndEdit()
             dv.RowFilter = strNewRowFilter
             txtStatusStripRowCount.Text = "Displayed Row Count: " & dv.Count
 
@@ -555,9 +558,9 @@ Public Class LogViewer
     End Sub
 
     Private Sub dgLogData_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgLogData.CellEndEdit
-        ' Any edit is replaced by the message text saved when editing began, so the grid content
-        ' never changes.
-        dgLogData.Item(strColMessage, iRowIndex).Value = strSavedMessgeText
+        ' Any edit is replaced by the text saved when editing began, so the grid content never
+        ' changes.
+        dgLogData.Item(e.ColumnIndex, iRowIndex).Value = strSavedMessgeText
 
     End Sub
 
@@ -569,7 +572,7 @@ Public Class LogViewer
             ' cell is edited.
             tb.ContextMenuStrip = cmsContextMenuDataGrid
             strSavedMessgeText = dgLogData.EditingControl.Text
-            iRowIndex = dgLogData.SelectedCells(0).RowIndex
+            iRowIndex = dgLogData.CurrentCell.RowIndex
             tb = Nothing
         End If
 
