@@ -174,6 +174,7 @@ namespace ScanKeys {
         this.cbPortSelect.Name = "cbPortSelect";
         this.cbPortSelect.Size = new System.Drawing.Size(81, 23);
         this.cbPortSelect.TabIndex = 1;
+        this.cbPortSelect.DropDown += new System.EventHandler(this.cbPortSelect_DropDown);
         // 
         // tbLastMsg
         // 
