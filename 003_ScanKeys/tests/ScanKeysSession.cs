@@ -94,8 +94,9 @@ namespace ScanKeys.Tests {
             if (KeyScannerUI.IsBeepEnabled() != on) Click(Get<Button>("btnBeepEnable"));
         }
 
-        public T Get<T>(string name) where T : Control {
-            return (T)Form.Controls.Find(name, true)[0];
+        /// <summary>One of the form's controls or components, by its field name.</summary>
+        public T Get<T>(string name) {
+            return (T)typeof(KeyScannerUI).GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(Form);
         }
 
         public string[] ListLines() {
@@ -116,6 +117,11 @@ namespace ScanKeys.Tests {
         }
 
         public void Dispose() {
+            // The program ends with its window; here the next session's form follows, so this
+            // form's timer, which no container disposes, and its message window go with it.
+            Get<System.Windows.Forms.Timer>("timer1").Dispose();
+            Get<MessageWindow>("WndHook").Dispose();
+            Client.Dispose();
             if (!Form.IsDisposed) Form.Close();
             Form.Dispose();
             Pump(600);

@@ -24,7 +24,7 @@ namespace Microsoft.WindowsCE.Forms {
         }
     }
 
-    public class MessageWindow {
+    public class MessageWindow : IDisposable {
         static readonly IntPtr HWND_BROADCAST = (IntPtr)0xFFFF;
         static readonly List<MessageWindow> windows = new List<MessageWindow>();
         static int lastHwnd = 0x10000;
@@ -38,6 +38,10 @@ namespace Microsoft.WindowsCE.Forms {
         }
 
         public IntPtr Hwnd { get; private set; }
+
+        public void Dispose() {
+            lock (windows) windows.Remove(this);
+        }
 
         protected virtual void WndProc(ref Message m) {
         }
