@@ -78,6 +78,15 @@ Public Class DialogBox
         m_abortRequest = True
     End Sub
 
+    ''' <summary>
+    ''' The dialog runs modelessly as a status window while a sequence runs, then is made modal for
+    ''' the result. A visible form can't be made modal, so it is hidden first.
+    ''' </summary>
+    Public Shadows Function ShowDialog() As DialogResult
+        Hide()
+        Return MyBase.ShowDialog()
+    End Function
+
     ' we have a global for this variable because sometimes the user abort takes a while so we need to be able to signal the process twice.
     Public Function checkAbortRequest()
         Return m_abortRequest

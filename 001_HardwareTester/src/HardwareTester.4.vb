@@ -90,7 +90,7 @@ Partial Public Class HardwareTester
     '******************************************************************
 #Region "Automatic Cycle Tests"
 
-    Private Sub chkOpenLoopTestXYZA_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOpenLoopTestXYZA.CheckStateChanged
+    Private Sub chkOpenLoopTestXYZA_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOpenLoopTestXYZA.CheckedChanged
 
         If Me.chkOpenLoopTestXYZA.Checked Then
             Me.pnlXaxis.Enabled = True
@@ -607,7 +607,7 @@ AbortTest:
 #Region "Slider Bar controls in input output panel"
     ' Make sure the slider from hw config is set to match these controls
     ' to avoid confusion
-    Private Sub chkEnableXAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableXAxis.CheckStateChanged
+    Private Sub chkEnableXAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableXAxis.CheckedChanged
 
         ' The analog command is set to the bias before the enable, so the axis starts from the
         ' bias value rather than from whatever command was last written.
@@ -621,7 +621,7 @@ AbortTest:
         End If
     End Sub
 
-    Private Sub chkEnableYAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableYAxis.CheckStateChanged
+    Private Sub chkEnableYAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableYAxis.CheckedChanged
 
         If chkEnableYAxis.Checked Then
             'Shift the bias back to zero and enable the servo
@@ -633,7 +633,7 @@ AbortTest:
         End If
     End Sub
 
-    Private Sub chkEnableZAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableZAxis.CheckStateChanged
+    Private Sub chkEnableZAxis_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableZAxis.CheckedChanged
 
         If chkEnableZAxis.Checked Then
             'Shift the bias back to zero and enable the servo
@@ -645,7 +645,7 @@ AbortTest:
         End If
     End Sub
 
-    Private Sub chkEnableOpenLoopSpindleTest_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkEnableOpenLoopSpindleTest.CheckStateChanged
+    Private Sub chkEnableOpenLoopSpindleTest_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkEnableOpenLoopSpindleTest.CheckedChanged
         If chkEnableOpenLoopSpindleTest.Checked Then
             pnlSpindle.Enabled = True
         Else

@@ -193,7 +193,7 @@ AbortHoming:
         CloseForm.Dispose()
     End Sub
 
-    Private Sub chkAtcFrontLimitSw_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAtcFrontLimitSw.CheckStateChanged
+    Private Sub chkAtcFrontLimitSw_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAtcFrontLimitSw.CheckedChanged
         ' Only the rising edge of either limit stops the timer, and computeAtcMoveTime does
         ' nothing unless timing was started.
         If chkAtcFrontLimitSw.Checked Then
@@ -202,7 +202,7 @@ AbortHoming:
     End Sub
 
 
-    Private Sub chkAtcBackLimitSw_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAtcBackLimitSw.CheckStateChanged
+    Private Sub chkAtcBackLimitSw_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAtcBackLimitSw.CheckedChanged
         If chkAtcBackLimitSw.Checked Then
             computeAtcMoveTime()
         End If
@@ -259,17 +259,17 @@ AbortHoming:
     '-----------------------------------------------------------------------------------------------------------------
     'DIAGNOSTICS Tab
     '-----------------------------------------------------------------------------------------------------------------
-    Private Sub chkOutputDiscrete_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCoolant.CheckStateChanged, _
-                      chkSpindleForwardCmd.CheckStateChanged, chkSpindleOrientCmd.CheckStateChanged, _
-                      chkSpindleReverseCmd.CheckStateChanged, chkToolUnclamp.CheckStateChanged, _
-                      chkDoorLock.CheckStateChanged, chkLubePump.CheckStateChanged, _
-                      chkEnableBrake.CheckStateChanged, chkStatusLight.CheckStateChanged, _
-                      chkTP23.CheckStateChanged, chkSpindleResetCmd.CheckStateChanged, _
-                      chkSpindleTapCmd.CheckStateChanged, _
-                      chkAtcFrontCommand.CheckStateChanged, chkAtcBackCommand.CheckStateChanged, _
-                      chkOutputSpare1.CheckStateChanged, chkOutputSpare2.CheckStateChanged, chkOutputSpare3.CheckStateChanged, _
-                      chkXAxisServoReset.CheckStateChanged, chkYAxisServoReset.CheckStateChanged, chkZAxisServoReset.CheckStateChanged, _
-                      chkNcReady1.CheckStateChanged, chkNcReady2.CheckStateChanged, chkNcReady3.CheckStateChanged, chkNcReady4.CheckStateChanged
+    Private Sub chkOutputDiscrete_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCoolant.CheckedChanged, _
+                      chkSpindleForwardCmd.CheckedChanged, chkSpindleOrientCmd.CheckedChanged, _
+                      chkSpindleReverseCmd.CheckedChanged, chkToolUnclamp.CheckedChanged, _
+                      chkDoorLock.CheckedChanged, chkLubePump.CheckedChanged, _
+                      chkEnableBrake.CheckedChanged, chkStatusLight.CheckedChanged, _
+                      chkTP23.CheckedChanged, chkSpindleResetCmd.CheckedChanged, _
+                      chkSpindleTapCmd.CheckedChanged, _
+                      chkAtcFrontCommand.CheckedChanged, chkAtcBackCommand.CheckedChanged, _
+                      chkOutputSpare1.CheckedChanged, chkOutputSpare2.CheckedChanged, chkOutputSpare3.CheckedChanged, _
+                      chkXAxisServoReset.CheckedChanged, chkYAxisServoReset.CheckedChanged, chkZAxisServoReset.CheckedChanged, _
+                      chkNcReady1.CheckedChanged, chkNcReady2.CheckedChanged, chkNcReady3.CheckedChanged, chkNcReady4.CheckedChanged
 
 
         ' Tag holds the output identifier. Any change to Checked, including one made in code, sets
@@ -687,7 +687,7 @@ AbortHoming:
         Return list
     End Function
 
-    Private Sub chkEnableDisplayUpdate_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkEnableDisplayUpdate_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableDisplayUpdate.CheckedChanged
         timerDisplayUpdate.Enabled = chkEnableDisplayUpdate.Checked
     End Sub
 

@@ -37,16 +37,17 @@ Public Module FormDriver
     ''' </summary>
     Public Function Answering(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form)) As List(Of String)
         Dim shown As New List(Of String)
-        Dim answered As New List(Of Form)
+        Dim openBoxes As New List(Of Form)
         Dim watcher As New Timer With {.Interval = 50}
         AddHandler watcher.Tick,
             Sub()
+                openBoxes.RemoveAll(Function(f) Not (f.Modal AndAlso f.Visible))
                 For Each f As Form In Application.OpenForms
-                    If f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f) Then
-                        answered.Add(f)
+                    If f.Modal AndAlso f.Visible AndAlso Not openBoxes.Contains(f) Then
+                        openBoxes.Add(f)
                         shown.Add(ShownText(f))
-                        If answered.Count <= answers.Length Then
-                            answers(answered.Count - 1)(f)
+                        If shown.Count <= answers.Length Then
+                            answers(shown.Count - 1)(f)
                         Else
                             f.DialogResult = DialogResult.Cancel
                         End If

@@ -8,15 +8,15 @@ Public NotInheritable Class TesterSession
     Implements IDisposable
 
     Private Shared ReadOnly TraceFile As String = Path.Combine(Path.GetTempPath(), "hwserverlite-tests.trace")
+    Private Shared ReadOnly InputPorts As Integer() = {&H300, &H301, &H302, &H303, &H304, &H305, &H306, &H307, &H308, &H309,
+                                                      &H310, &H311, &H312, &H313, &H316, &H317, &H318, &H319,
+                                                      &H31C, &H31D, &H31E, &H31F, &H322, &H323, &H324, &H325, &H326, &H327}
 
     Public ReadOnly Form As Global.HardwareTester.HardwareTester
 
     Public Sub New()
-        Environment.SetEnvironmentVariable("HWSERVERLITE_TRACE", TraceFile)
-        For Each address As Integer In New Integer() {&H300, &H301, &H302, &H303, &H304, &H305, &H306, &H307, &H308, &H309,
-                                                      &H310, &H311, &H312, &H313, &H316, &H317, &H318, &H319,
-                                                      &H31C, &H31D, &H31E, &H31F, &H322, &H323, &H324, &H325, &H326, &H327}
-            HWServerLiteImport.OutPort(address, 0)
+        For Each address As Integer In InputPorts
+            WriteInput(address, 0)
         Next
         ClearTrace()
         Form = New Global.HardwareTester.HardwareTester()
@@ -24,14 +24,21 @@ Public NotInheritable Class TesterSession
         Pump(300)
     End Sub
 
+    ''' <summary>Sets an input register, leaving the write out of the trace.</summary>
+    Public Shared Sub WriteInput(ByVal address As Integer, ByVal value As Integer)
+        Environment.SetEnvironmentVariable("HWSERVERLITE_TRACE", "/dev/null")
+        HWServerLiteImport.OutPort(address, value)
+        Environment.SetEnvironmentVariable("HWSERVERLITE_TRACE", TraceFile)
+    End Sub
+
     ''' <summary>Sets an input register, then lets the I/O and display timers show it.</summary>
     Public Sub SetInput(ByVal address As Integer, ByVal value As Integer)
-        HWServerLiteImport.OutPort(address, value)
+        WriteInput(address, value)
         Pump(600)
     End Sub
 
     Public Function Trace() As String()
-        Return If(File.Exists(TraceFile), File.ReadAllLines(TraceFile), New String() {})
+        Return File.ReadAllLines(TraceFile)
     End Function
 
     Public Sub ClearTrace()

@@ -1,0 +1,97 @@
+Imports HardwareTester
+
+Public Class PageTests
+    <Fact>
+    Public Sub SpindlePwmOutputsAndReadouts()
+        Using tester As New TesterSession()
+            Dim form = tester.Form
+            Click(form.chkEnableOpenLoopSpindleTest)
+            Assert.True(form.pnlSpindle.Enabled)
+            tester.ClearTrace()
+            form.updnPWMCommandSpindle.Value = 300
+            Click(form.chkSpindleForwardCmd)
+            Assert.Equal(New String() {"AnalogOut 3 300", "SetDiscreteOutput 22"}, tester.Trace())
+            TesterSession.WriteInput(&H322, &H10)
+            TesterSession.WriteInput(&H324, &H80)
+            tester.SetInput(&H325, &H25)
+            Assert.Equal("16", form.txtEncSpindle.Text)
+            Assert.Equal("90", form.txtIndexAngleSpindle.Text)
+            Click(form.chkEnableOpenLoopSpindleTest)
+            Assert.False(form.chkSpindleForwardCmd.Checked)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimeAtcMeasuresTheMoveBetweenTheLimits()
+        Using tester As New TesterSession()
+            Dim form = tester.Form
+            Dim shown = Answering(Sub() Click(form.btnAtcTimeMove), Reply(DialogResult.OK), Reply(DialogResult.OK))
+            Assert.Contains("ATC is not homed", shown(1))
+
+            Answering(Sub() form.rdbAtcManualControl.Checked = True, Reply(DialogResult.OK))
+            Click(form.chkAtcBackCommand)
+            form.rdbAtcAutomaticControl.Checked = True
+            Assert.False(form.chkAtcBackCommand.Checked)
+            Click(form.chkAtcBackCommand)
+            tester.SetInput(&H304, 1)
+            tester.ClearTrace()
+            Answering(Sub() Click(form.btnAtcTimeMove), Reply(DialogResult.OK))
+            Assert.Equal(New String() {"SetDiscreteOutput 16", "ClearDiscreteOutput 15"}, tester.Trace())
+            Assert.Equal("Timing move... ", form.txtAtcMoveTime.Text)
+            TesterSession.WriteInput(&H304, 0)
+            tester.SetInput(&H303, &H80)
+            Assert.Matches("^0\.[0-9]{2}$", form.txtAtcMoveTime.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BrakeTestingAsksThenEnablesTheBrakeBox()
+        Using tester As New TesterSession()
+            Dim form = tester.Form
+            Answering(Sub() Click(form.chkEnabkeBrakeTesting), Reply(DialogResult.Cancel))
+            Assert.False(form.chkEnableBrake.Enabled)
+            Dim shown = Answering(Sub() Click(form.chkEnabkeBrakeTesting), Reply(DialogResult.OK))
+            Assert.StartsWith("This will enable testing the Z-Axis brake.", Assert.Single(shown))
+            Assert.True(form.chkEnableBrake.Enabled)
+            Assert.True(form.chkEnabkeBrakeTesting.Checked)
+            tester.ClearTrace()
+            Click(form.chkEnableBrake)
+            Assert.Equal(New String() {"SetDiscreteOutput 14"}, tester.Trace())
+            Click(form.chkEnabkeBrakeTesting)
+            Assert.False(form.chkEnableBrake.Enabled)
+            Assert.Equal("ClearDiscreteOutput 14", tester.Trace().Last())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DebugTabTimerAndTimings()
+        Using tester As New TesterSession()
+            Dim form = tester.Form
+            form.updnIOTimerInterval.Value = 20
+            Assert.Equal(20, form.timerHWIO.Interval)
+            Assert.NotEqual("", form.txtMaxTimeBtwnIO.Text)
+            Assert.Throws(Of OverflowException)(Sub() Click(form.btnDivideByZero))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LimitedAccessTabsHideUntilSpare3OrTheBackDoor()
+        Using tester As New TesterSession()
+            Dim form = tester.Form
+            form.Tabs.SelectedTab = form.TabPage13
+            Assert.False(form.TabPage13.Visible)
+            Assert.True(form.btnBackDoor.Visible)
+            tester.SetInput(&H305, &H40)
+            form.Tabs.SelectedTab = form.TabPage2
+            form.Tabs.SelectedTab = form.TabPage13
+            Assert.True(form.TabPage13.Visible)
+            tester.SetInput(&H305, 0)
+            form.Tabs.SelectedTab = form.TabPage2
+            form.Tabs.SelectedTab = form.TabPage13
+            Assert.False(form.TabPage13.Visible)
+            Click(form.btnBackDoor)
+            Assert.True(form.TabPage13.Visible)
+            Assert.False(form.btnBackDoor.Visible)
+        End Using
+    End Sub
+End Class
