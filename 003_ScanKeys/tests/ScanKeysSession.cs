@@ -23,6 +23,7 @@ namespace ScanKeys.Tests {
 
         readonly Process socat;
         readonly FileStream board;
+        readonly Thread reader;
         readonly StringBuilder received = new StringBuilder();
         public readonly KeyScannerUI Form;
         public readonly Client Client;
@@ -34,7 +35,8 @@ namespace ScanKeys.Tests {
                 $"pty,raw,echo=0,link={BoardEnd} pty,raw,echo=0,link={PanelPort}") { UseShellExecute = false });
             while (!File.Exists(BoardEnd) || !File.Exists(PanelPort)) Thread.Sleep(20);
             board = new FileStream(BoardEnd, FileMode.Open, FileAccess.ReadWrite);
-            new Thread(ReadBoard) { IsBackground = true }.Start();
+            reader = new Thread(ReadBoard) { IsBackground = true };
+            reader.Start();
 
             Form = new KeyScannerUI();
             Form.Show();
@@ -48,7 +50,9 @@ namespace ScanKeys.Tests {
                 int n;
                 while ((n = board.Read(buffer, 0, buffer.Length)) > 0)
                     lock (received) received.Append(Encoding.ASCII.GetString(buffer, 0, n));
-            } catch (IOException) { }
+            } catch (Exception) {
+                // socat has gone: the board is unplugged.
+            }
         }
 
         /// <summary>Types the socat port into the port box and clicks Open.</summary>
@@ -125,8 +129,9 @@ namespace ScanKeys.Tests {
             if (!Form.IsDisposed) Form.Close();
             Form.Dispose();
             Pump(600);
-            socat.Kill();
+            if (!socat.HasExited) socat.Kill();
             socat.WaitForExit();
+            reader.Join(1000);
             board.Dispose();
             RemoveLinks();
         }
