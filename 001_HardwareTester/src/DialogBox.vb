@@ -80,10 +80,13 @@ Public Class DialogBox
 
     ''' <summary>
     ''' The dialog runs modelessly as a status window while a sequence runs, then is made modal for
-    ''' the result. A visible form can't be made modal, so it is hidden first.
+    ''' the result. A visible form can't be made modal, so it is hidden first. Mono disables every
+    ''' open form when one goes modal, and a hidden form stays open until its window is destroyed,
+    ''' so the window is destroyed too; ShowDialog makes it anew.
     ''' </summary>
     Public Shadows Function ShowDialog() As DialogResult
         Hide()
+        DestroyHandle()
         Return MyBase.ShowDialog()
     End Function
 

@@ -53,7 +53,7 @@ Partial Public Class HardwareTester
     Private Sub HideChildControls(ByVal bHide As Boolean)
         Dim ctrlChild As Control
 
-        ' Once the back door is open, a request to hide shows every page instead.
+        ' Once the back door is open, a request to hide shows the selected page instead.
         If bHide And Not m_bBackDoorIsOpen Then
             For Each ctrlChild In Tabs.TabPages
                 ctrlChild.Visible = False
@@ -61,7 +61,7 @@ Partial Public Class HardwareTester
             btnBackDoor.Visible = True
         Else
             For Each ctrlChild In Tabs.TabPages
-                ctrlChild.Visible = True
+                ctrlChild.Visible = ctrlChild Is Tabs.SelectedTab
             Next
             btnBackDoor.Visible = False
         End If

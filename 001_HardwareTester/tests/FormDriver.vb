@@ -21,23 +21,35 @@ Public Module FormDriver
             .Invoke(ctrl, New Object() {EventArgs.Empty})
     End Sub
 
-    ''' <summary>An answer that closes the box with the given result.</summary>
+    ''' <summary>An answer that presses the message box's button for the given result.</summary>
     Public Function Reply(ByVal result As DialogResult) As Action(Of Form)
-        Return Sub(f) f.DialogResult = result
+        Return Sub(f) PressUsable(f, result.ToString())
     End Function
 
-    ''' <summary>An answer that clicks the box's button of that name.</summary>
+    ''' <summary>An answer that presses the box's button of that name.</summary>
     Public Function Press(ByVal buttonName As String) As Action(Of Form)
-        Return Sub(f) Click(f.Controls.Find(buttonName, True)(0))
+        Return Sub(f) PressUsable(f, buttonName)
     End Function
+
+    ''' <summary>Clicks the box's button of that name or text, only if a user could press it.</summary>
+    Private Sub PressUsable(ByVal box As Form, ByVal button As String)
+        Dim target As Control = box.Controls.Find(button, True).Concat(
+            box.Controls.OfType(Of Button)().Where(Function(b) b.Text = button)).FirstOrDefault()
+        If target Is Nothing OrElse Not (box.Enabled AndAlso target.Enabled AndAlso target.Visible) Then
+            Throw New InvalidOperationException("""" & box.Text & """ has no " & button & " button a user can press")
+        End If
+        Click(target)
+    End Sub
 
     ''' <summary>
     ''' Runs the action and answers each modal box it opens with the next answer, in order; a box
-    ''' beyond the answers is cancelled. Returns the text each box showed.
+    ''' beyond the answers, or one whose answer can't be pressed, is cancelled and fails the test.
+    ''' Returns the text each box showed.
     ''' </summary>
     Public Function Answering(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form)) As List(Of String)
         Dim shown As New List(Of String)
         Dim openBoxes As New List(Of Form)
+        Dim failures As New List(Of String)
         Dim watcher As New Timer With {.Interval = 50}
         AddHandler watcher.Tick,
             Sub()
@@ -46,11 +58,12 @@ Public Module FormDriver
                     If f.Modal AndAlso f.Visible AndAlso Not openBoxes.Contains(f) Then
                         openBoxes.Add(f)
                         shown.Add(ShownText(f))
-                        If shown.Count <= answers.Length Then
+                        Try
                             answers(shown.Count - 1)(f)
-                        Else
+                        Catch ex As Exception
+                            failures.Add(ex.Message)
                             f.DialogResult = DialogResult.Cancel
-                        End If
+                        End Try
                         Exit For
                     End If
                 Next
@@ -61,6 +74,7 @@ Public Module FormDriver
         Finally
             watcher.Dispose()
         End Try
+        Assert.Empty(failures)
         Return shown
     End Function
 

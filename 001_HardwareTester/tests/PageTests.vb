@@ -22,7 +22,7 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub TimeAtcMeasuresTheMoveBetweenTheLimits()
+    Public Sub HomeAtcThenTimeAtcMeasuresTheMoveBetweenTheLimits()
         Using tester As New TesterSession()
             Dim form = tester.Form
             Dim shown = Answering(Sub() Click(form.btnAtcTimeMove), Reply(DialogResult.OK), Reply(DialogResult.OK))
@@ -32,14 +32,23 @@ Public Class PageTests
             Click(form.chkAtcBackCommand)
             form.rdbAtcAutomaticControl.Checked = True
             Assert.False(form.chkAtcBackCommand.Checked)
-            Click(form.chkAtcBackCommand)
-            tester.SetInput(&H304, 1)
+
+            tester.MakeReady()
+            TesterSession.WriteInput(&H304, 1)
+            tester.SetInput(&H303, &H9)
+            tester.ClearTrace()
+            shown = Answering(Sub() Click(form.btnHomeATC), Press("btnGO"), Press("btnOk"))
+            Assert.StartsWith("Home Y Axis and ATC", shown(0))
+            Assert.Contains("Homing complete.", shown(1))
+            Dim steps = {"ServoYEnable", "AnalogOut 1 -100", "ServoYDisable", "SetDiscreteOutput 15"}
+            Assert.Equal(steps, tester.Trace().Where(Function(l) steps.Contains(l)).ToArray())
+
             tester.ClearTrace()
             Answering(Sub() Click(form.btnAtcTimeMove), Reply(DialogResult.OK))
             Assert.Equal(New String() {"SetDiscreteOutput 16", "ClearDiscreteOutput 15"}, tester.Trace())
             Assert.Equal("Timing move... ", form.txtAtcMoveTime.Text)
             TesterSession.WriteInput(&H304, 0)
-            tester.SetInput(&H303, &H80)
+            tester.SetInput(&H303, &H81)
             Assert.Matches("^0\.[0-9]{2}$", form.txtAtcMoveTime.Text)
         End Using
     End Sub
@@ -75,23 +84,32 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub LimitedAccessTabsHideUntilSpare3OrTheBackDoor()
+    Public Sub OnlyTheSelectedPageShowsAndLimitedAccessPagesHideUntilSpare3OrTheBackDoor()
         Using tester As New TesterSession()
             Dim form = tester.Form
+            Dim shownPages = Function() form.Tabs.TabPages.Cast(Of TabPage)().Where(Function(p) p.Visible).ToArray()
+            form.Tabs.SelectedTab = form.TabPage4
+            Assert.Equal({form.TabPage4}, shownPages())
             form.Tabs.SelectedTab = form.TabPage13
-            Assert.False(form.TabPage13.Visible)
+            Assert.Empty(shownPages())
+            Assert.False(form.btnDivideByZero.Visible)
             Assert.True(form.btnBackDoor.Visible)
             tester.SetInput(&H305, &H40)
             form.Tabs.SelectedTab = form.TabPage2
+            Assert.Equal({form.TabPage2}, shownPages())
             form.Tabs.SelectedTab = form.TabPage13
-            Assert.True(form.TabPage13.Visible)
+            Assert.Equal({form.TabPage13}, shownPages())
+            Assert.True(form.btnDivideByZero.Visible)
+            Assert.False(form.chkWatchDogDisabled.Visible)
             tester.SetInput(&H305, 0)
             form.Tabs.SelectedTab = form.TabPage2
             form.Tabs.SelectedTab = form.TabPage13
-            Assert.False(form.TabPage13.Visible)
+            Assert.Empty(shownPages())
             Click(form.btnBackDoor)
-            Assert.True(form.TabPage13.Visible)
+            Assert.Equal({form.TabPage13}, shownPages())
             Assert.False(form.btnBackDoor.Visible)
+            form.Tabs.SelectedTab = form.TabPage1
+            Assert.Equal({form.TabPage1}, shownPages())
         End Using
     End Sub
 End Class
