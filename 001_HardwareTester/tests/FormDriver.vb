@@ -21,6 +21,19 @@ Public Module FormDriver
             .Invoke(ctrl, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' Sends a control the window message a right click on it ends with (WM_CONTEXTMENU). Mono
+    ''' shows a control's ContextMenu (a text box has its own) in place of its ContextMenuStrip and
+    ''' holds the caller until that menu is dismissed, so a control that has one fails instead.
+    ''' </summary>
+    Public Sub RightClick(ByVal ctrl As Control)
+        If GetType(Control).GetField("context_menu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ctrl) IsNot Nothing Then
+            Throw New InvalidOperationException("A right click opens the control's own menu")
+        End If
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(ctrl, New Object() {Message.Create(ctrl.Handle, &H7B, ctrl.Handle, New IntPtr(-1))})
+    End Sub
+
     ''' <summary>An answer that presses the message box's button for the given result.</summary>
     Public Function Reply(ByVal result As DialogResult) As Action(Of Form)
         Return Sub(f) PressUsable(f, result.ToString())

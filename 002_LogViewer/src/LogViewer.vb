@@ -40,6 +40,16 @@ Public Class LogViewer
 
         dv = dt.DefaultView
         dgLogData.DataSource = dv
+        ' Disable filters.
+        strCriticalityFilter = ""
+        strMessageIncludeFilter = ""
+        strMessageExcludeFilter = ""
+        strTypeFilter = ""
+    End Sub
+
+    ' Size the datagrid columns. Mono makes the bound columns anew when the form is shown, so this
+    ' runs on Load rather than in New.
+    Private Sub LogViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These indices follow the order the columns were added above: Seq Num, Time, Criticality,
         ' Type, Message.
         dgLogData.Columns(0).Width = 80
@@ -56,12 +66,6 @@ Public Class LogViewer
         ' selected in it.
         dgLogData.Columns(4).ReadOnly = False
         dgLogData.Columns(4).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-
-        ' Disable filters.
-        strCriticalityFilter = ""
-        strMessageIncludeFilter = ""
-        strMessageExcludeFilter = ""
-        strTypeFilter = ""
     End Sub
 
     Private Sub btnLoadLogFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadLogFile.Click
@@ -571,6 +575,10 @@ Public Class LogViewer
             ' This replaces the text box's default menu with the include and exclude menu while a
             ' cell is edited.
             tb.ContextMenuStrip = cmsContextMenuDataGrid
+            ' Under Mono the text box's own menu would win over the strip, and an edit that a
+            ' filter hides would take the row from under the open editor, so the box only selects.
+            tb.ContextMenu = Nothing
+            tb.ReadOnly = True
             strSavedMessgeText = dgLogData.EditingControl.Text
             iRowIndex = dgLogData.CurrentCell.RowIndex
             tb = Nothing

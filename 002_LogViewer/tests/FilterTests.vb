@@ -22,8 +22,7 @@ Public Class FilterTests
 
             ' A right click on the Machine IO box opens the menu for it.
             Dim box As CheckBox = viewer.Form.chkMachine_IO
-            GetType(Control).GetMethod("WmContextMenu", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                .Invoke(box, New Object() {Message.Create(box.Handle, &H7B, box.Handle, New IntPtr(-1))})
+            RightClick(box)
             viewer.Form.miClearAllButThis.PerformClick()
             viewer.Form.cmsContextMenuFilter.Close()
             Assert.Equal(New String() {"Air valve closed"}, viewer.ShownMessages())

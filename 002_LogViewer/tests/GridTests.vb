@@ -12,28 +12,42 @@ Public Class GridTests
         Using viewer As New ViewerSession()
             viewer.LoadFile("history.txt")
             Dim box As TextBox = EditMessage(viewer, 0)
-            Assert.Same(viewer.Form.cmsContextMenuDataGrid, box.ContextMenuStrip)
             box.Select(8, 5)
-            viewer.Form.miTextFilterIncludesSelection.PerformClick()
+            RightClick(box)
+            Dim menu As ContextMenuStrip = viewer.Form.cmsContextMenuDataGrid
+            Assert.True(menu.Visible)
+            menu.Items("miTextFilterIncludesSelection").PerformClick()
+            menu.Close()
             Assert.Equal("valve", viewer.Form.cmbMsgFilterInclude.Text)
             Assert.Equal(New String() {"Coolant valve opened", "Air valve closed"}, viewer.ShownMessages())
 
             Click(viewer.Form.btnClearMsgFilter)
             box = EditMessage(viewer, 1)
             box.Select(2, 4)
-            viewer.Form.miTextFilterExcludesSelection.PerformClick()
+            RightClick(box)
+            menu.Items("miTextFilterExcludesSelection").PerformClick()
+            menu.Close()
             Assert.Equal("axis", viewer.Form.cmbMsgFilterExclude.Text)
             Assert.Equal(3, viewer.ShownMessages().Length)
         End Using
     End Sub
 
     <Fact>
-    Public Sub AnEditIsReverted()
+    Public Sub AnEditUnderATextFilterIsRevertedAndTheViewerGoesOn()
         Using viewer As New ViewerSession()
             viewer.LoadFile("history.txt")
-            EditMessage(viewer, 2).Text = "changed"
+            viewer.Form.cmbMsgFilterInclude.Text = "valve"
+            Click(viewer.Form.btnApplyMsgFilter)
+            Dim box As TextBox = EditMessage(viewer, 1)
+            box.SelectAll()
+            For Each c As Char In "changed"
+                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+            Next
             viewer.Form.dgLogData.EndEdit()
-            Assert.Equal("Air valve closed", viewer.ShownMessages()(2))
+            Pump(100)
+            Assert.Equal(New String() {"Coolant valve opened", "Air valve closed"}, viewer.ShownMessages())
+            Assert.True(viewer.Form.Visible)
         End Using
     End Sub
 
