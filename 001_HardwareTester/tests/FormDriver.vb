@@ -30,8 +30,13 @@ Public Module FormDriver
         If GetType(Control).GetField("context_menu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ctrl) IsNot Nothing Then
             Throw New InvalidOperationException("A right click opens the control's own menu")
         End If
+        SendMessage(ctrl, &H7B, ctrl.Handle, New IntPtr(-1))
+    End Sub
+
+    ''' <summary>Hands a window message to the control's own WndProc, as its message loop does.</summary>
+    Public Sub SendMessage(ByVal ctrl As Control, ByVal msg As Integer, ByVal wparam As IntPtr, ByVal lparam As IntPtr)
         GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .Invoke(ctrl, New Object() {Message.Create(ctrl.Handle, &H7B, ctrl.Handle, New IntPtr(-1))})
+            .Invoke(ctrl, New Object() {Message.Create(ctrl.Handle, msg, wparam, lparam)})
     End Sub
 
     ''' <summary>An answer that presses the message box's button for the given result.</summary>

@@ -41,8 +41,7 @@ Public Class GridTests
             Dim box As TextBox = EditMessage(viewer, 1)
             box.SelectAll()
             For Each c As Char In "changed"
-                GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                    .Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                SendMessage(box, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
             Next
             viewer.Form.dgLogData.EndEdit()
             Pump(100)
