@@ -119,7 +119,7 @@ Partial Public Class HardwareTester
     Private Sub btnStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStopX.Click, btnStopY.Click, btnStopZ.Click
         ' shut off the motor (should leave the servo enable status alone.)
         AnalogOut(0, sliderXAxisBias.Value)
-        AnalogOut(1, sliderYAxisBias.Value)
+        AnalogOut(1, -sliderYAxisBias.Value)
         AnalogOut(2, sliderZAxisBias.Value)
     End Sub
 
@@ -625,7 +625,7 @@ AbortTest:
 
         If chkEnableYAxis.Checked Then
             'Shift the bias back to zero and enable the servo
-            AnalogOut(1, sliderYAxisBias.Value)
+            AnalogOut(1, -sliderYAxisBias.Value)
             ServoYEnable()
         Else
             'Disable the servo system

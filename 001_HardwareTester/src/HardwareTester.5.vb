@@ -492,7 +492,7 @@ AbortHoming:
             m_bHomingXInProgress = False
         End If
         If m_bHomingYInProgress AndAlso chkYAxisHomeSwitch.Checked Then
-            HWServerLiteImport.AnalogOut(1, Me.sliderYAxisBias.Value)
+            HWServerLiteImport.AnalogOut(1, -Me.sliderYAxisBias.Value)
             chkEnableYAxis.CheckState = System.Windows.Forms.CheckState.Unchecked
             m_bHomingYInProgress = False
         End If
@@ -552,7 +552,7 @@ AbortHoming:
         timerPulse.Enabled = False
 
         HWServerLiteImport.AnalogOut(0, Me.sliderXAxisBias.Value)
-        HWServerLiteImport.AnalogOut(1, Me.sliderYAxisBias.Value)
+        HWServerLiteImport.AnalogOut(1, -Me.sliderYAxisBias.Value)
         HWServerLiteImport.AnalogOut(2, Me.sliderZAxisBias.Value)
         chkSpindleForwardCmd.Checked = False
         chkSpindleReverseCmd.Checked = False

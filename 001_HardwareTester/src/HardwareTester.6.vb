@@ -14,9 +14,9 @@ Partial Public Class HardwareTester
 
         txtText = CType(sender, TextBox)
         If IsNumeric(txtText.Text) Then
-            ' IsNumeric accepts fractions, which CInt rounds to nearest even ("2.5" gives 2). Text
-            ' outside the Short range throws OverflowException.
-            iNewTxtVal = CShort(CInt(txtText.Text))
+            ' IsNumeric accepts fractions, which CShort rounds to nearest even ("2.5" gives 2). Text
+            ' outside the Short range is held at its ends, then clamped to the slider below.
+            iNewTxtVal = CShort(Math.Max(Short.MinValue, Math.Min(Short.MaxValue, CDbl(txtText.Text))))
             ' All three axes are clamped to the X slider's range. TrackBar.Value throws outside
             ' its own Minimum and Maximum, so the sliders must share one range.
             If (iNewTxtVal > sliderXAxisBias.Maximum) Then
@@ -170,9 +170,9 @@ Partial Public Class HardwareTester
 
         BinaryBitTestBit += 1I
         ' Bits run 1 to 11 going up. Bit 0 is reached only by stepping down. 2 ^ n is a Double, so
-        ' CShort converts it; 2 ^ 11 = 2048 fits a Short.
+        ' CShort converts it; 2 ^ 11 = 2048 is past the DAC range, so LimitOutput gives 2047.
         BinaryBitTestBit = CShort(Math.Min(BinaryBitTestBit, 11))
-        UpdateAnalogTestDisplay(CShort((2 ^ BinaryBitTestBit)))
+        UpdateAnalogTestDisplay(LimitOutput(CShort((2 ^ BinaryBitTestBit))))
         ' Copying the readout lets the ±0.1 V buttons continue from the voltage of the bit just
         ' set.
         txtCommandedVoltage.Text = txtAnalogTestCmdDecimal.Text

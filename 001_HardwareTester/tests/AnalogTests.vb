@@ -21,6 +21,11 @@ Public Class AnalogTests
             Click(form.cmdAnalogTestBinaryDown)
             Click(form.cmdAnalogTestBinaryDown)
             Assert.Equal("0000 0000 0000", form.txtAnalogTestCmdBinary.Text)
+            For bit As Integer = 0 To 12
+                Click(form.cmdAnalogTestBinaryUp)
+            Next
+            Assert.Equal("0111 1111 1111", form.txtAnalogTestCmdBinary.Text)
+            Assert.Equal("AnalogOut 1 2047", tester.Trace().Last())
 
             form.txtCommandedVoltage.Text = "1"
             Click(form.cmdCmdVoltageUp)

@@ -41,19 +41,19 @@ Public Class AxisTests
             form.txtYAxisBias.Text = "7"
             Assert.Equal(7, form.sliderYAxisBias.Value)
             Assert.Equal("AnalogOut 1 -7", tester.Trace().Last())
-            form.txtXAxisBias.Text = "99"
+            form.txtXAxisBias.Text = "40000"
             Assert.Equal(20, form.sliderXAxisBias.Value)
 
             tester.ClearTrace()
             Click(form.btnStopY)
-            Assert.Equal(New String() {"AnalogOut 0 20", "AnalogOut 1 7", "AnalogOut 2 0"}, tester.Trace())
+            Assert.Equal(New String() {"AnalogOut 0 20", "AnalogOut 1 -7", "AnalogOut 2 0"}, tester.Trace())
 
             form.updnPulseDurationY.Value = 50
             tester.ClearTrace()
             Click(form.btnExecutePwmPulseY)
             Assert.Equal(New String() {"AnalogOut 1 -40"}, tester.Trace())
             Pump(300)
-            Assert.Equal(New String() {"AnalogOut 1 -40", "AnalogOut 0 20", "AnalogOut 1 7", "AnalogOut 2 0"}, tester.Trace())
+            Assert.Equal(New String() {"AnalogOut 1 -40", "AnalogOut 0 20", "AnalogOut 1 -7", "AnalogOut 2 0"}, tester.Trace())
         End Using
     End Sub
 
@@ -77,6 +77,21 @@ Public Class AxisTests
             shown = Answering(Sub() Click(form.btnAxisTestX), Press("btnCancel"))
             Assert.Single(shown)
             Assert.Empty(tester.Trace())
+
+            ' Abort, pressed on the running log once the servo is on, disables it and holds the log.
+            Dim aborter As New Timer With {.Interval = 50}
+            AddHandler aborter.Tick,
+                Sub()
+                    For Each box As DialogBox In Application.OpenForms.OfType(Of DialogBox)().ToArray()
+                        If box.btnAbort.Visible AndAlso box.lblText.Text.Contains("Clearing faults") Then Press("btnAbort")(box)
+                    Next
+                End Sub
+            aborter.Start()
+            shown = Answering(Sub() Click(form.btnAxisTestX), Press("btnGoMinus"), Press("btnOk"))
+            aborter.Dispose()
+            Assert.Contains("TEST ABORTED!", shown(1))
+            Assert.DoesNotContain("Test complete.", shown(1))
+            Assert.Equal("ServoXDisable", tester.Trace().Where(Function(l) l.StartsWith("Servo")).Last())
         End Using
     End Sub
 End Class
