@@ -258,10 +258,11 @@ Public Class LogViewer
 
                     ' For early Labview logs, there was no Session end line. Thus, while the file was read a new line was not added.
                     ' In such cases the end date is not populated.  This fixes that issue.
-                    If txtLogEndDate.Enabled = False Then
+                    If txtLogEndDate.Enabled = False And strLastReadDataLine.Contains(vbTab) Then
                         ' This falls back to the last line read, taking its second tab field cut
                         ' at the first period. For example, a second field of "10:15:30.250" gives
-                        ' "10:15:30". After Cancel it is the line where reading stopped.
+                        ' "10:15:30". After Cancel it is the line where reading stopped. A last line
+                        ' without a tab leaves the end date Not Available.
                         txtLogEndDate.Text = strLastReadDataLine.Split(CChar(vbTab))(1).Split("."c)(0)
                         txtLogEndDate.Enabled = True
                     End If

@@ -35,6 +35,10 @@ Public Class LoadFileTests
 
             viewer.LoadFile("malformed.txt", Reply(DialogResult.OK))
             Assert.Equal(New String() {"First row", "After the bad line"}, viewer.ShownMessages())
+
+            viewer.LoadFile("notab.txt", Reply(DialogResult.Cancel))
+            Assert.Equal(New String() {"First row"}, viewer.ShownMessages())
+            Assert.Equal("Not Available", viewer.Form.txtLogEndDate.Text)
         End Using
     End Sub
 
