@@ -2,6 +2,8 @@ using System;
 using System.IO;
 using System.IO.Ports;
 using System.Linq;
+using System.Reflection;
+using System.Threading;
 using System.Windows.Forms;
 using Xunit;
 
@@ -32,6 +34,17 @@ namespace ScanKeys.Tests {
                 ScanKeysSession.Pump(300);
                 Assert.False(KeyScannerUI.FrontPanel.ComPort.IsOpen);
                 Assert.Equal("Open", session.Get<Button>("btnCommOpenClose").Text);
+
+                // Closed and opened again at once: the reader still in its read ends, one is left.
+                ScanKeysSession.Click(session.Get<Button>("btnCommOpenClose"));
+                ScanKeysSession.Pump(300);
+                var readThread = typeof(KeyScannerUI).GetField("readThread", BindingFlags.NonPublic | BindingFlags.Static);
+                var oldReader = (Thread)readThread.GetValue(null);
+                ScanKeysSession.Click(session.Get<Button>("btnCommOpenClose"));
+                ScanKeysSession.Click(session.Get<Button>("btnCommOpenClose"));
+                ScanKeysSession.Pump(1000);
+                Assert.False(oldReader.IsAlive);
+                Assert.True(((Thread)readThread.GetValue(null)).IsAlive);
             }
         }
 

@@ -100,9 +100,9 @@ namespace ScanKeys {
         public void OpenSerialPort(string name) {
             try {
                 FrontPanel.SetupSerialPort(name);
-                // A reader already running is told to stop before a new one starts. Stopping only
-                // clears the shared flag, and the new thread sets it again at once, so an old
-                // thread blocked in ReadLine can keep looping alongside the new one.
+                // A reader already running is told to stop before a new one starts. The new thread
+                // sets the shared flag again at once, so an old thread blocked in ReadLine ends
+                // when it sees that it is no longer readThread.
                 if (ReadContinue) {
                     ShutdownReadThread();
                 }
@@ -382,12 +382,12 @@ namespace ScanKeys {
         /// <summary>
         /// This method runs on the worker thread. Each line is handed to the UI thread through
         /// Invoke, because ProcessSerialPortInput touches controls. Timeouts and every other
-        /// exception are swallowed so that only ReadContinue can end the loop. The error count is
-        /// reset each time the port is opened.
+        /// exception are swallowed so that only ReadContinue, or a newer reader, can end the loop.
+        /// The error count is reset each time the port is opened.
         /// </summary>
         public void Read() {
             ErrorCount = 0;
-            while (ReadContinue) {
+            while (ReadContinue && readThread == Thread.CurrentThread) {
                 try {
                     string message = FrontPanel.ReadLine();
                     // ReadContinue is checked again after the blocking read, so a line that
@@ -402,11 +402,11 @@ namespace ScanKeys {
                             ProcessSerialPortInput(message);
                         }
                     }
-                    Thread.Sleep(10);
                 }
                 catch (System.TimeoutException) { }
                 catch {
                 }
+                Thread.Sleep(10);
 
             }
         }
@@ -470,14 +470,12 @@ namespace ScanKeys {
         private void btnCommOpenClose_Click(object sender, EventArgs e) {
             if (FrontPanel.ComPort.IsOpen) {
                 CloseSerialPort();
-                // These captions are overwritten by the next timer tick, which sets the caption
-                // from IsOpen.
-                btnCommOpenClose.Text = "Close";
+                btnCommOpenClose.Text = FrontPanel.ComPort.IsOpen ? "Close" : "Open";
             }
             else {
                 PortName= cbPortSelect.Text;
                 OpenSerialPort(PortName);
-                btnCommOpenClose.Text = "Open";
+                btnCommOpenClose.Text = FrontPanel.ComPort.IsOpen ? "Close" : "Open";
             }
         }
 
