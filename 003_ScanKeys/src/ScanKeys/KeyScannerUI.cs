@@ -50,7 +50,7 @@ namespace ScanKeys {
             // The designer's fixed COM1 to COM4 list is replaced by the ports the system reports.
             // COM2 is preferred whenever any port exists, even if COM2 is not among them, so
             // PortName can name a port that is absent.
-            if (ports.GetLength(0) > 0) {
+            if (ports.Length > 0) {
                 cbPortSelect.Text = "COM2";
             }
             PortName = cbPortSelect.Text;

@@ -186,7 +186,6 @@ namespace FrontPanelInterface
         public void SendDigiInToClient(sIntVal din)
         {
             IntPtr wParam = (IntPtr)(0);
-            IntPtr lParam = (IntPtr)(0);
             uint uMsg = 0;
 
             uMsg = Win32.WM_KEYDOWN;
@@ -203,7 +202,6 @@ namespace FrontPanelInterface
         public void SendDigiOutToClient(sIntVal dout)
         {
             IntPtr wParam = (IntPtr)(0);
-            IntPtr lParam = (IntPtr)(0);
             uint uMsg = 0;
 
             uMsg = Win32.WM_KEYDOWN;
@@ -218,7 +216,6 @@ namespace FrontPanelInterface
         public void SendLedChangedToClient(sIntVal ledstate)
         {
             IntPtr wParam = (IntPtr)(0);
-            IntPtr lParam = (IntPtr)(0);
             uint uMsg = 0;
 
             uMsg = Win32.WM_KEYDOWN;
@@ -319,8 +316,8 @@ namespace FrontPanelInterface
                         {
                             // Digit characters become numbers by subtracting '0'. Only '0' to '7'
                             // pass the range check below, and any other character leaves ret at 0.
-                            row = (int)(ch_row - '0');
-                            col = (int)(ch_col - '0');
+                            row = ch_row - '0';
+                            col = ch_col - '0';
 
                             if ((row >= 0) && (row < 8) && (col >= 0) && (col < 8))
                             {
@@ -330,7 +327,7 @@ namespace FrontPanelInterface
                                 // and column 3 give val 0x23.
                                 KeyState.val = row << 4;
                                 KeyState.val += col;
-                                KeyState.UpDown = (((updown == 'U') ? true : false));
+                                KeyState.UpDown = (updown == 'U');
                                 KeyState.Panel = panel;
 
                                 LastKeyMessage.str = msg;
@@ -364,8 +361,6 @@ namespace FrontPanelInterface
                 char separator = msg[i++];
                 // i is 3 here, so this takes characters 3 and 4 as the two hex digits.
                 string valstr = msg.Substring(i, 2);
-                char c3 = msg[i++];
-                char c4 = msg[i];
 
 
                 if (prefix == 'D')
