@@ -6,15 +6,13 @@ Partial Public Class HardwareTester
 
     Private Sub HWTester_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Hook the cross thread common interface
-        Call InitFGPA()
+        Call InitFPGA()
 
         'Set up to read the inputs
-        Dim iIndex As Integer
-        iIndex = 0
         Dim i As Integer
         ' arrayInDescription needs at least as many entries as arrayInAddress. A repeated address
         ' makes Dictionary.Add throw.
-        For i = iIndex To arrayInAddress.GetUpperBound(0)
+        For i = 0 To arrayInAddress.GetUpperBound(0)
             'add the parameters to the collection of input ports
             Dim port As New portData
             port.Address = arrayInAddress(i)
@@ -22,9 +20,6 @@ Partial Public Class HardwareTester
             port.PortName = arrayInDescription(i)
             m_dicInputPorts.Add(port.Address, port)
         Next i
-
-        Dim rcb As Integer = 774 'HWcRegOutCMDB_G
-        Dim rcd As Integer = 775 'HWcRegOutCMDD_G
 
         Dim listOutputCheckBoxes As New List(Of Control)
         ' Only check boxes that already carry a Tag are collected.
@@ -285,7 +280,7 @@ Partial Public Class HardwareTester
     Private Sub btnAxisTestX_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAxisTestX.Click, btnAxisTestY.Click, btnAxisTestZ.Click
         Dim theControl As Button = sender
         Dim iOpenLoopMoveAxis As Integer
-        Dim tmetkDirection As Integer
+        Dim calibrationDirection As Integer
         ' Open-loop move time in milliseconds; the later wait for motion is AxisTestDur + 1000.
         Dim AxisTestDur As Integer = 3000
         Dim AxisTestSampleTime As Integer = 50
@@ -299,30 +294,30 @@ Partial Public Class HardwareTester
 
         ' Init
         iOpenLoopMoveAxis = 0
-        tmetkDirection = 1
+        calibrationDirection = 1
 
         sMoveDescription = theControl.Parent.Tag
 
-        ' Note: tmetkDirection is a calibration item -- this is a q & d method
+        ' Note: calibrationDirection is a calibration item -- this is a q & d method
         ' X-axis moves in positive direction with positive voltage
         ' Y-axis moves in negative direction with positive voltage
         ' Z-axis moves in positive direction with positive voltage
         Select Case theControl.Parent.Tag
             Case "X-Axis"
                 iOpenLoopMoveAxis = 0
-                tmetkDirection = 1
+                calibrationDirection = 1
                 chkEnable = chkEnableXAxis
                 chkFault = chkServoFaultX
                 chkServoReset = chkXAxisServoReset
             Case "Y-Axis"
                 iOpenLoopMoveAxis = 1
-                tmetkDirection = -1
+                calibrationDirection = -1
                 chkEnable = chkEnableYAxis
                 chkFault = chkServoFaultY
                 chkServoReset = chkYAxisServoReset
             Case "Z-Axis"
                 iOpenLoopMoveAxis = 2
-                tmetkDirection = 1
+                calibrationDirection = 1
                 chkEnable = chkEnableZAxis
                 chkFault = chkServoFaultZ
                 chkServoReset = chkZAxisServoReset
@@ -358,10 +353,10 @@ Partial Public Class HardwareTester
         ' theDirection at 0, which makes the amplitude 0 and the tach check fail.
         Dim strDirection As String = " direction not set "
         If retVal = DialogBox.Results.GO_POSITIVE Then
-            theDirection = 1 * tmetkDirection
+            theDirection = 1 * calibrationDirection
             strDirection = " in the positive direction"
         ElseIf retVal = DialogBox.Results.GO_NEGATIVE Then
-            theDirection = -1 * tmetkDirection
+            theDirection = -1 * calibrationDirection
             strDirection = " in the negative direction"
         End If
         ' The amplitude takes the 50 ms sample time as its magnitude, so the open-loop command is

@@ -8,24 +8,23 @@ Partial Public Class HardwareTester
         Dim machine_axis_enable As CheckBox
         Const LOOP_INTERVAL As Integer = 40000
         Const COUNT_PER_LOOP As Integer = 100
-        Dim machine_axis_u_v_w As Integer = 0
-        Dim machine_axis_code As String = CType(selectedButton.Parent.Tag, String)
+        Dim machine_axis As Integer = 0
         Dim Direction As Integer = 1
         Dim CCW_Multiplier As Integer = 1
-        Dim servo_fault_x As CheckBox
-        Dim servo_reset_x As CheckBox
+        Dim servo_fault As CheckBox
+        Dim servo_reset As CheckBox
         Dim actualCommand As Integer = 0
 
         machine_axis_enable = chkEnableXAxis
-        servo_fault_x = chkServoFaultX
-        servo_reset_x = chkXAxisServoReset
+        servo_fault = chkServoFaultX
+        servo_reset = chkXAxisServoReset
 
         ' get Y axis control from user interface
-        machine_axis_u_v_w = 1
+        machine_axis = 1
         CCW_Multiplier = -1
         machine_axis_enable = chkEnableYAxis
-        servo_fault_x = chkServoFaultY
-        servo_reset_x = chkYAxisServoReset
+        servo_fault = chkServoFaultY
+        servo_reset = chkYAxisServoReset
 
         ' Homing requires NC ready. The I/O tick clears it whenever the E-stop input is off.
         If Not chkNcReady1.Checked Then
@@ -36,16 +35,16 @@ Partial Public Class HardwareTester
             Return
         End If
 
-        Dim CloseForm As New DialogBox
+        Dim frmHoming As New DialogBox
         Dim results As DialogBox.Results
         ' 75 pixels inset from upper left corner of screen
-        CloseForm.Left = 75
-        CloseForm.Top = 25
+        frmHoming.Left = 75
+        frmHoming.Top = 25
 
         ' always on top
-        CloseForm.TopMost = True
+        frmHoming.TopMost = True
         ' set the title of the message form
-        CloseForm.setTitle("Home Y Axis and ATC")
+        frmHoming.setTitle("Home Y Axis and ATC")
         Dim feedbackMessage As String = "This will home the Y-axis and ATC with the following steps:" & vbCrLf & _
             "1.  Enable servo amp " & vbCrLf & _
             "2.  Reset any servo faults" & vbCrLf & _
@@ -58,13 +57,13 @@ Partial Public Class HardwareTester
             "or press Cancel to exit homing."
         ' process events and check if Abort has been pressed
         ' wait 10 ms so the user has a chance to click the abort button
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 10) Then GoTo AbortHoming
-        CloseForm.setButtonVisibility(True, False, False, True, False, False) ' visible GO and CANCEL
-        CloseForm.ShowDialog()
-        results = CloseForm.getResults()
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 10) Then GoTo AbortHoming
+        frmHoming.setButtonVisibility(True, False, False, True, False, False) ' visible GO and CANCEL
+        frmHoming.ShowDialog()
+        results = frmHoming.getResults()
         Select Case results
             Case DialogBox.Results.CANCEL
-                CloseForm.Close()
+                frmHoming.Close()
                 Exit Sub
             Case Else
         End Select
@@ -84,49 +83,49 @@ Partial Public Class HardwareTester
         End Select
         actualCommand = COUNT_PER_LOOP * Direction
         ' make all the buttons inVisible except disabled. 
-        CloseForm.setButtonVisibility(False, False, False, False, False, True)
+        frmHoming.setButtonVisibility(False, False, False, False, False, True)
         ' show to refresh the buttons.
-        CloseForm.Show()
+        frmHoming.Show()
 
         feedbackMessage = "Starting Y-Axis and ATC Homing..." & vbCrLf
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
 
         feedbackMessage &= "Enabling servo ..." & vbCrLf
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 200) Then GoTo AbortHoming
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 200) Then GoTo AbortHoming
         machine_axis_enable.CheckState = System.Windows.Forms.CheckState.Checked
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
 
         feedbackMessage &= "Clearing faults ..." & vbCrLf
-        servo_reset_x.CheckState = System.Windows.Forms.CheckState.Unchecked
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 200) Then GoTo AbortHoming
+        servo_reset.CheckState = System.Windows.Forms.CheckState.Unchecked
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 200) Then GoTo AbortHoming
 
-        servo_reset_x.CheckState = System.Windows.Forms.CheckState.Checked
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
-        servo_reset_x.CheckState = System.Windows.Forms.CheckState.Unchecked
-        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 2000) Then GoTo AbortHoming
+        servo_reset.CheckState = System.Windows.Forms.CheckState.Checked
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
+        servo_reset.CheckState = System.Windows.Forms.CheckState.Unchecked
+        If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 2000) Then GoTo AbortHoming
         ' The fault is read only after the reset pulse: off 200 ms, on 1000 ms, then off again for
         ' a 2000 ms settle.
-        If servo_fault_x.Checked Then
+        If servo_fault.Checked Then
             feedbackMessage &= "   FAIL - servo amp fault active!" & vbCrLf
             feedbackMessage += "   Check " + selectedButton.Parent.Tag + " for loose " + vbCrLf + _
                 "   cables.  Also check servo LED " + vbCrLf + _
                 "   display for fault status in upper" + vbCrLf + _
                 "   drive electronics cabinet." + vbCrLf
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100) Then GoTo AbortHoming
             feedbackMessage &= "Disabling servo ..." & vbCrLf
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 200) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 200) Then GoTo AbortHoming
 
             machine_axis_enable.CheckState = System.Windows.Forms.CheckState.Unchecked
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
 
             feedbackMessage &= "Home failed." & vbCrLf
             'allow this to fail
-            UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000)
+            UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000)
         Else
             feedbackMessage &= "No active faults" & vbCrLf
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
             feedbackMessage &= "Commanding axis ..." & vbCrLf
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
 
             ' The move is always COUNT_PER_LOOP * CCW_Multiplier = 100 * -1 = -100, whichever GO
             ' button was pressed. The direction-based actualCommand computed earlier is
@@ -136,12 +135,12 @@ Partial Public Class HardwareTester
             ' Writes the command to axis 1 (Y) and starts timerPulse with a 40000 ms interval. If
             ' timerPulse is already running, nothing is written. When the timer fires, all three
             ' axes go back to their slider bias values.
-            executeOpenLoopMove(LOOP_INTERVAL, actualCommand, machine_axis_u_v_w)
+            executeOpenLoopMove(LOOP_INTERVAL, actualCommand, machine_axis)
             'Home the y axis
             m_bHomingYInProgress = True
             Do While m_bHomingYInProgress
                 feedbackMessage &= "."
-                If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+                If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
             Loop
             feedbackMessage &= vbCrLf
 
@@ -149,30 +148,30 @@ Partial Public Class HardwareTester
             ' routine aborts, and the abort path disables the servo.
             If chkAtcBackLimitSw.Checked Then
                 feedbackMessage &= "Commanding ATC to back postion ..." & vbCrLf
-                If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100) Then GoTo AbortHoming
+                If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100) Then GoTo AbortHoming
                 Me.chkAtcFrontCommand.Checked = False
                 Me.chkAtcBackCommand.Checked = True
             Else
                 feedbackMessage &= "The ATC is not on the back limit switch. " & vbCrLf & _
                     "Move it all back ""Home ATC"" again." & vbCrLf
-                UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100)
+                UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100)
                 GoTo AbortHoming
             End If
 
             'disable the axis
             feedbackMessage &= "Disabling servo ..." & vbCrLf
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 200) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 200) Then GoTo AbortHoming
 
             machine_axis_enable.CheckState = System.Windows.Forms.CheckState.Unchecked
-            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000) Then GoTo AbortHoming
+            If UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000) Then GoTo AbortHoming
 
             feedbackMessage &= "Homing complete." & vbCrLf
             'allow this to fail
-            UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 1000)
+            UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 1000)
             'show the done button and wait for user to click done or close button (X).
-            CloseForm.setButtonVisibility(False, False, False, False, True, False)
-            CloseForm.ShowDialog()
-            CloseForm.Dispose()
+            frmHoming.setButtonVisibility(False, False, False, False, True, False)
+            frmHoming.ShowDialog()
+            frmHoming.Dispose()
             Exit Sub
         End If
 
@@ -180,17 +179,17 @@ Partial Public Class HardwareTester
 ' Every aborted step ends here, and the axis is always disabled whatever step was reached.
 AbortHoming:
         feedbackMessage &= "   HOMING ABORTED!" & vbCrLf
-        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100)
+        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100)
         'disable the axis
         machine_axis_enable.CheckState = System.Windows.Forms.CheckState.Unchecked
         feedbackMessage &= "Disabling Servo. " & vbCrLf
-        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100)
+        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100)
         feedbackMessage &= "Done. " & vbCrLf
-        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, CloseForm, 100)
+        UpdateStatus_DoEvents_CheckAbort(feedbackMessage, frmHoming, 100)
         'show the done button and wait for user to click done or close button (X).
-        CloseForm.setButtonVisibility(False, False, False, False, True, False)
-        CloseForm.ShowDialog()
-        CloseForm.Dispose()
+        frmHoming.setButtonVisibility(False, False, False, False, True, False)
+        frmHoming.ShowDialog()
+        frmHoming.Dispose()
     End Sub
 
     Private Sub chkAtcFrontLimitSw_CheckStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAtcFrontLimitSw.CheckedChanged
@@ -423,7 +422,7 @@ AbortHoming:
             txtInputPortData.Text = dataText
             txtInputPortData2.Text = dataText2
 
-            txtTimeBtwnCycles.Text = String.Format("{0:F}", TimeBtwnIO / DAC_MAX_VOLTS)
+            txtTimeBtwnCycles.Text = String.Format("{0:F}", TimeBtwnIO / 10)
 
             'Update Inputs in top grey box
             Dim cb As CheckBox
@@ -513,7 +512,7 @@ AbortHoming:
 
             If TimeBtwnIO > i64MaxTimeBtwnIO Then
                 i64MaxTimeBtwnIO = TimeBtwnIO
-                txtMaxTimeBtwnIO.Text = String.Format("{0:F}", i64MaxTimeBtwnIO / DAC_MAX_VOLTS)
+                txtMaxTimeBtwnIO.Text = String.Format("{0:F}", i64MaxTimeBtwnIO / 10)
             End If
 
             timer.StartTimer()
@@ -560,8 +559,8 @@ AbortHoming:
 
     End Sub
 
-#Region "FGPA"
-    Private Sub InitFGPA()
+#Region "FPGA"
+    Private Sub InitFPGA()
         Dim FPGA_FOUND As Boolean = HWServerLiteImport.FPGA_Initialize()
 
         ' The I/O timer starts only when the FPGA is found. The watchdog is disabled either way.

@@ -28,15 +28,15 @@ Partial Public Class HardwareTester
             ' other Tag leaves the outputs unchanged.
             Select Case txtText.Parent.Tag
                 Case "X-Axis"
-                    sliderXAxisBias.Value = CInt(iNewTxtVal)
+                    sliderXAxisBias.Value = iNewTxtVal
                     HWServerLiteImport.AnalogOut(0, sliderXAxisBias.Value)
                 Case "Y-Axis"
-                    sliderYAxisBias.Value = CInt(iNewTxtVal)
+                    sliderYAxisBias.Value = iNewTxtVal
                     ' The Y channel gets the slider value with its sign flipped, so a positive Y
                     ' bias drives channel 1 negative.
                     HWServerLiteImport.AnalogOut(1, -sliderYAxisBias.Value)
                 Case "Z-Axis"
-                    sliderZAxisBias.Value = CInt(iNewTxtVal)
+                    sliderZAxisBias.Value = iNewTxtVal
                     HWServerLiteImport.AnalogOut(2, sliderZAxisBias.Value)
                 Case "Spindle"
             End Select
@@ -168,7 +168,7 @@ Partial Public Class HardwareTester
 
     Private Sub cmdAnalogTestBinaryUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnalogTestBinaryUp.Click
 
-        BinaryBitTestBit += 1I
+        BinaryBitTestBit += 1
         ' Bits run 1 to 11 going up. Bit 0 is reached only by stepping down. 2 ^ n is a Double, so
         ' CShort converts it; 2 ^ 11 = 2048 is past the DAC range, so LimitOutput gives 2047.
         BinaryBitTestBit = CShort(Math.Min(BinaryBitTestBit, 11))
@@ -179,7 +179,7 @@ Partial Public Class HardwareTester
     End Sub
 
     Private Sub cmdAnalogTestBinaryDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnalogTestBinaryDown.Click
-        BinaryBitTestBit -= 1I
+        BinaryBitTestBit -= 1
         ' Stepping below bit 0 stops at -1, which outputs 0 V instead of a single bit.
         BinaryBitTestBit = CShort(Math.Max(BinaryBitTestBit, -1))
         If BinaryBitTestBit = -1 Then
@@ -240,7 +240,7 @@ Partial Public Class HardwareTester
         ' A 12-bit signed range, the same range the library comment gives for AnalogOut.
         uplimit = 2047
         lolimit = -2048
-        retval = CShort(Math.Min(uplimit, Math.Max(lolimit, val)))
+        retval = Math.Min(uplimit, Math.Max(lolimit, val))
         Return retval
 
     End Function
@@ -334,7 +334,6 @@ Partial Public Class HardwareTester
             Dim delPos As Long
             Dim delTime As TimeSpan
 
-            Static timecount As Integer = 0
             encoderVal = CurrentEncoderVal
             timeNow = Now()
             delPos = encoderVal - Me.lastEncoderVal
